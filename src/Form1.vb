@@ -2204,14 +2204,14 @@ Public Class Form1
             ' DataSetNaam Définieren DataSet is in een virtuele ruimte, die NIET bewaard wordt indien de applicatie gesloten wordt
             Dim ds3 As New DataSet
             ' ds3 is new here, so it has no data before this Clear. The table gets the name
-            ' "leerlingen", and the DisplayMember path below depends on that name.
+            ' "leerlingen", and the DataSource below takes the table by that name.
             ds3.Clear()
             'Conversie van data uit de DDBB in de DataSet datatype
             da3.Fill(ds3, "leerlingen") ' DataSet laden
             'Aanpassingen van Combobox4 base on criteria voor Combobox3
-            ComboBox4.DataSource = ds3
+            ComboBox4.DataSource = ds3.Tables("leerlingen")
             'Laadt alle id's van de tafel leerlingen
-            ComboBox4.DisplayMember = "leerlingen.id"
+            ComboBox4.DisplayMember = "id"
             'Code afsluiten
             cn2.Close()
         End If
@@ -2240,15 +2240,15 @@ Public Class Form1
             da4.SelectCommand = dbCommand4
             ' DataSetNaam Définieren DataSet is in een virtuele ruimte, die NIET bewaard wordt indien de applicatie gesloten wordt
             Dim ds4 As New DataSet
-            ' The table name "leerlingen" again has to match the first part of the DisplayMember
-            ' path "leerlingen.naam".
+            ' The table name "leerlingen" again has to match the name that the DataSource below
+            ' takes from ds4.
             ds4.Clear()
             'Conversie van data uit de DDBB in de DataSet datatype
             da4.Fill(ds4, "leerlingen") ' DataSet laden
             'Aanpassingen van Combobox4 base on criteria voor Combobox4
-            ComboBox4.DataSource = ds4
+            ComboBox4.DataSource = ds4.Tables("leerlingen")
             'Laadt alle naam's van de tafel leerlingen
-            ComboBox4.DisplayMember = "leerlingen.naam"
+            ComboBox4.DisplayMember = "naam"
             'Code afsluiten
             cn3.Close()
         End If

@@ -174,6 +174,22 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub IdAndNaamOfferTheValuesOfTheDatabase()
+        ChooseFile("openSaveButton")
+        Choose(Window.ComboBox3, "id")
+        Assert.Equal({"1", "2", "3", "4", "5", "6"}, Texts(Window.ComboBox4))
+        Choose(Window.ComboBox3, "naam")
+        Assert.Equal({"Anouk", "Bram", "Daan", "Emma", "Lotte", "Sem"}, Texts(Window.ComboBox4))
+        Choose(Window.ComboBox3, "profiel")
+        Assert.Equal({"CM", "EM", "NG", "NT"}, Texts(Window.ComboBox4))
+        Choose(Window.ComboBox3, "id")
+        Choose(Window.ComboBox4, "4")
+        Assert.Equal({"4|Emma|NT"}, Run())
+        Assert.Equal("SELECT  * FROM leerlingen WHERE id = 4", Window.TextBox2.Text)
+        Assert.Equal("4|Emma|NT|||", TextBoxes())
+    End Sub
+
+    <Fact>
     Public Sub BeforeTheDatabaseIsLoadedTheQueryOnlyGivesAMessage()
         Dim message As String = Nothing
         WithDialog(AddressOf Window.Button1.PerformClick,
