@@ -2046,7 +2046,7 @@ Public Class Form1
             ComboBox5.Text = "1"
         End If
         'Op tafel leerlingen : indien men voor gedeeltelijk vrij veel velden waarden kiest dan kan men kiezen uit 1 velden waarop ORDER BY kan gebeuren bij de koppeling leerlingen - profielen
-        If (ComboBox1.Text = "id,naam,leerlingen.profiel" Or ComboBox1.Text = "id,naam,vak1" Or ComboBox1.Text = "id,naam,vak2" Or ComboBox1.Text = "id,naam,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
+        If (ComboBox1.Text = "id,naam,leerlingen.profiel" Or ComboBox1.Text = "id,naam,vak1" Or ComboBox1.Text = "id,naam,vak2" Or ComboBox1.Text = "id,naam,vak3" Or ComboBox1.Text = "naam,leerlingen.profiel,vak1" Or ComboBox1.Text = "naam,leerlingen.profiel,vak2" Or ComboBox1.Text = "naam,leerlingen.profiel,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
             ' Three-column join lists give positions 1 to 3.
             ComboBox5.Items.Clear()
             ComboBox5.Items.Add("1")
@@ -2056,7 +2056,7 @@ Public Class Form1
             ComboBox5.Text = "1"
         End If
         'Op tafel leerlingen : indien men voor gedeeltelijk vrij veel velden waarden kiest dan kan men kiezen uit 1 velden waarop ORDER BY kan gebeuren bij de koppeling leerlingen - profielen
-        If (ComboBox1.Text = "id,leerlingen.profiel,vak1" Or ComboBox1.Text = "id,leerlingen.profiel,vak2" Or ComboBox1.Text = "id,leerlingen.profiel,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
+        If (ComboBox1.Text = "id,leerlingen.profiel,vak1" Or ComboBox1.Text = "id,leerlingen.profiel,vak2" Or ComboBox1.Text = "id,leerlingen.profiel,vak3" Or ComboBox1.Text = "naam,vak1,vak2" Or ComboBox1.Text = "naam,vak1,vak3" Or ComboBox1.Text = "naam,vak2,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
             ComboBox5.Items.Clear()
             ComboBox5.Items.Add("1")
             ComboBox5.Items.Add("2")
@@ -2065,10 +2065,8 @@ Public Class Form1
             ComboBox5.Text = "1"
         End If
         'Op tafel leerlingen : indien men voor gedeeltelijk vrij veel velden waarden kiest dan kan men kiezen uit 1 velden waarop ORDER BY kan gebeuren bij de koppeling leerlingen - profielen
-        If (ComboBox1.Text = "id,vak1,vak2" Or ComboBox1.Text = "id,vak2,vak3" Or ComboBox1.Text = "id,vak1,vak3" Or ComboBox1.Text = "vak1,vak2,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
-            ' The blocks in this handler all run in turn, and a later matching block replaces the
-            ' list set by an earlier one. So for a text that appears in more than one condition,
-            ' the last matching block decides the list in ComboBox5.
+        If (ComboBox1.Text = "id,vak1,vak2" Or ComboBox1.Text = "id,vak2,vak3" Or ComboBox1.Text = "id,vak1,vak3" Or ComboBox1.Text = "vak1,vak2,vak3" Or ComboBox1.Text = "leerlingen.profiel,vak1,vak2" Or ComboBox1.Text = "leerlingen.profiel,vak1,vak3" Or ComboBox1.Text = "leerlingen.profiel,vak2,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
+            ' More three-column join lists, again with positions 1 to 3.
             ComboBox5.Items.Clear()
             ComboBox5.Items.Add("1")
             ComboBox5.Items.Add("2")
@@ -2077,7 +2075,7 @@ Public Class Form1
             ComboBox5.Text = "1"
         End If
         ' Four-column join lists give positions 1 to 4.
-        If (ComboBox1.Text = "id,naam,leerlingen.profiel,vak1" Or ComboBox1.Text = "id,naam,leerlingen.profiel,vak2" Or ComboBox1.Text = "id,naam,leerlingen.profiel,vak3" Or ComboBox1.Text = "vak1,vak2,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
+        If (ComboBox1.Text = "id,naam,leerlingen.profiel,vak1" Or ComboBox1.Text = "id,naam,leerlingen.profiel,vak2" Or ComboBox1.Text = "id,naam,leerlingen.profiel,vak3" Or ComboBox1.Text = "id,naam,vak1,vak2" Or ComboBox1.Text = "id,naam,vak1,vak3" Or ComboBox1.Text = "id,naam,vak2,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
             ComboBox5.Items.Clear()
             ComboBox5.Items.Add("1")
             ComboBox5.Items.Add("2")
@@ -2087,7 +2085,7 @@ Public Class Form1
             ComboBox5.Text = "1"
         End If
         'Op tafel leerlingen : indien men voor gedeeltelijk vrij veel velden waarden kiest dan kan men kiezen uit 1 velden waarop ORDER BY kan gebeuren bij de koppeling leerlingen - profielen
-        If (ComboBox1.Text = "id,leerlingen.profiel,vak1,vak2" Or ComboBox1.Text = "id,leerlingen.profiel,vak1,vak3" Or ComboBox1.Text = "id,leerlingen.profiel,vak2,vak3" Or ComboBox1.Text = "vak1,vak2,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
+        If (ComboBox1.Text = "id,leerlingen.profiel,vak1,vak2" Or ComboBox1.Text = "id,leerlingen.profiel,vak1,vak3" Or ComboBox1.Text = "id,leerlingen.profiel,vak2,vak3" Or ComboBox1.Text = "naam,leerlingen.profiel,vak1,vak2" Or ComboBox1.Text = "naam,leerlingen.profiel,vak1,vak3" Or ComboBox1.Text = "naam,leerlingen.profiel,vak2,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
             ' More four-column join lists, again with positions 1 to 4.
             ComboBox5.Items.Clear()
             ComboBox5.Items.Add("1")
@@ -2098,8 +2096,8 @@ Public Class Form1
             ComboBox5.Text = "1"
         End If
         'Op tafel leerlingen : indien men voor gedeeltelijk vrij veel velden waarden kiest dan kan men kiezen uit 1 velden waarop ORDER BY kan gebeuren bij de koppeling leerlingen - profielen
-        If ComboBox1.Text = "id,vak1,vak2,vak3" And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
-            ' The last four-column join list, with positions 1 to 4.
+        If (ComboBox1.Text = "id,vak1,vak2,vak3" Or ComboBox1.Text = "naam,vak1,vak2,vak3" Or ComboBox1.Text = "leerlingen.profiel,vak1,vak2,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
+            ' The last four-column join lists, with positions 1 to 4.
             ComboBox5.Items.Clear()
             ComboBox5.Items.Add("1")
             ComboBox5.Items.Add("2")
@@ -2110,7 +2108,7 @@ Public Class Form1
         End If
 
         'Op tafel leerlingen : indien men voor gedeeltelijk vrij veel velden waarden kiest dan kan men kiezen uit 1 velden waarop ORDER BY kan gebeuren bij de koppeling leerlingen - profielen
-        If (ComboBox1.Text = "id,naam,leerlingen.profiel,vak1,vak2" Or ComboBox1.Text = "id,naam,leerlingen.profiel,vak1,vak3" Or ComboBox1.Text = "id,naam,leerlingen.profiel,vak2,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
+        If (ComboBox1.Text = "id,naam,leerlingen.profiel,vak1,vak2" Or ComboBox1.Text = "id,naam,leerlingen.profiel,vak1,vak3" Or ComboBox1.Text = "id,naam,leerlingen.profiel,vak2,vak3" Or ComboBox1.Text = "id,leerlingen.profiel,vak1,vak2,vak3") And ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" Then
             ' Five-column join lists give positions 1 to 5.
             ComboBox5.Items.Clear()
             ComboBox5.Items.Add("1")

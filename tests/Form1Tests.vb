@@ -127,6 +127,8 @@ Public Class Form1Tests
     <InlineData("profielen", "profiel,vak1,vak3", 3)>
     <InlineData(Join, "id,naam,leerlingen.profiel,vak2", 4)>
     <InlineData(Join, "*", 6)>
+    <InlineData(Join, "naam,vak1,vak2", 3)>
+    <InlineData(Join, "vak1,vak2,vak3", 3)>
     Public Sub TheSelectListSetsTheOrderByPositions(ByVal table As String, ByVal columns As String, ByVal positions As Integer)
         ChooseFile("openSaveButton")
         Choose(Window.ComboBox2, table)
