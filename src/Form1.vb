@@ -93,21 +93,25 @@ Public Class Form1
                 'Laden van de querystring in de tekstvakje
                 TextBox2.Text = QueryString
             Else
-                ' Only the field id is compared without quotes, as a number. Every other field
-                ' goes into the WHERE part between single quotes. Examples: "WHERE id = 3" against
-                ' "WHERE naam = 'x'" or "WHERE vak1 = 'wiskunde'". This id test comes first, so
-                ' with the join and "*" a WHERE on id keeps the "*" and skips the explicit column
-                ' list below.
+                ' The value of ComboBox4 goes to the database as the parameter ?, not pasted into
+                ' the SQL, so a quote in a value stays part of it. TextBox2 shows the value in the
+                ' place of ?: only for the field id without quotes, as a number, for every other
+                ' field between single quotes. Examples: "WHERE id = 3" against "WHERE naam = 'x'"
+                ' or "WHERE vak1 = 'wiskunde'". This id test comes first, so with the join and "*"
+                ' a WHERE on id keeps the "*" and skips the explicit column list below.
+                Dim Waarde As String = ComboBox4.Text
+                Dim Getoond As String = "'" + Waarde + "'"
                 If ComboBox3.Text = "id" Then
+                    Getoond = Waarde
                     If CheckBox3.Checked = True Then
                         ' ComboBox4 holds the id value here. When ComboBox3 is "id", ComboBox4 was
                         ' filled from "Select id From leerlingen" in
-                        ' ComboBox3_SelectedIndexChanged, so its text is a number that can stand
+                        ' ComboBox3_SelectedIndexChanged, so its text is a number that is shown
                         ' unquoted.
-                        QueryString = "SELECT " + Distinct + " " + ComboBox1.Text + " FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = " + ComboBox4.Text + " ORDER BY " + ComboBox5.Text + " " + ComboBox6.Text
+                        QueryString = "SELECT " + Distinct + " " + ComboBox1.Text + " FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = ? ORDER BY " + ComboBox5.Text + " " + ComboBox6.Text
                     End If
                     If CheckBox3.Checked = False Then
-                        QueryString = "SELECT " + Distinct + " " + ComboBox1.Text + " FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = " + ComboBox4.Text
+                        QueryString = "SELECT " + Distinct + " " + ComboBox1.Text + " FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = ?"
                     End If
                 Else
                     ' This long join text appears as a literal in many places in this class. Every
@@ -117,24 +121,24 @@ Public Class Form1
                     If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "*" Then
                         If CheckBox3.Checked = True Then
                             ' With the join and "*", the six columns are listed by name and
-                            ' profiel is taken as leerlingen.profiel. Example: "SELECT
+                            ' profiel is taken as leerlingen.profiel. Shown as: "SELECT
                             ' id,naam,leerlingen.profiel,vak1,vak2,vak3 FROM (leerlingen INNER
                             ' JOIN profielen ON leerlingen.profiel = profielen.profiel) WHERE
                             ' leerlingen.profiel = 'CM' ORDER BY 1 ASC".
-                            QueryString = "SELECT " + Distinct + " id,naam,leerlingen.profiel,vak1,vak2,vak3 FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = '" + ComboBox4.Text + "' ORDER BY " + ComboBox5.Text + " " + ComboBox6.Text
+                            QueryString = "SELECT " + Distinct + " id,naam,leerlingen.profiel,vak1,vak2,vak3 FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = ? ORDER BY " + ComboBox5.Text + " " + ComboBox6.Text
                         End If
                         If CheckBox3.Checked = False Then
-                            QueryString = "SELECT " + Distinct + " id,naam,leerlingen.profiel,vak1,vak2,vak3 FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = '" + ComboBox4.Text + "'"
+                            QueryString = "SELECT " + Distinct + " id,naam,leerlingen.profiel,vak1,vak2,vak3 FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = ?"
                         End If
                     Else
                         ' This is the general case for any other table, SELECT list or WHERE
-                        ' field. ComboBox1 is used as typed and the value is quoted. Example:
-                        ' "SELECT  profiel,vak2 FROM profielen WHERE vak2 = 'economie'".
+                        ' field. ComboBox1 is used as typed and the value is shown quoted.
+                        ' Example: "SELECT  profiel,vak2 FROM profielen WHERE vak2 = 'economie'".
                         If CheckBox3.Checked = True Then
-                            QueryString = "SELECT " + Distinct + " " + ComboBox1.Text + " FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = '" + ComboBox4.Text + "' ORDER BY " + ComboBox5.Text + " " + ComboBox6.Text
+                            QueryString = "SELECT " + Distinct + " " + ComboBox1.Text + " FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = ? ORDER BY " + ComboBox5.Text + " " + ComboBox6.Text
                         End If
                         If CheckBox3.Checked = False Then
-                            QueryString = "SELECT " + Distinct + " " + ComboBox1.Text + " FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = '" + ComboBox4.Text + "'"
+                            QueryString = "SELECT " + Distinct + " " + ComboBox1.Text + " FROM " + ComboBox2.Text + " WHERE " + ComboBox3.Text + " = ?"
                         End If
                     End If
                 End If
@@ -204,6 +208,7 @@ Public Class Form1
                 Dim dbCommand2 As OleDbCommand = New OleDbCommand(QueryString, cn)
                 dbCommand2.CommandType = CommandType.Text
                 dbCommand2.CommandText = QueryString
+                dbCommand2.Parameters.AddWithValue("?", Waarde)
                 Dim da2 As New OleDbDataAdapter(dbCommand2)
                 da2.SelectCommand = dbCommand2
                 ' DataSetNaam Définieren
@@ -1870,8 +1875,8 @@ Public Class Form1
                     TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
                 End If
                 ' The query text is shown last, after the grid and the bindings are set. It is
-                ' exactly the string that was sent to the database.
-                TextBox2.Text = QueryString
+                ' the string that was sent to the database, with the value in the place of ?.
+                TextBox2.Text = QueryString.Replace(" = ?", " = " + Getoond)
             End If
             'Einde van het laden van de data
         End If

@@ -227,6 +227,11 @@ Public Class Form1Tests
         Assert.Equal({"5|Lotte|EM", "2|Bram|EM"}, Run())
         Assert.Equal("SELECT  * FROM leerlingen WHERE profiel = 'EM' ORDER BY 1 DESC", Window.TextBox2.Text)
         Assert.Equal("5|Lotte|EM|||", TextBoxes())
+        ' A typed name with a quote in it is compared as a whole and finds no pupil.
+        Choose(Window.ComboBox3, "naam")
+        Window.ComboBox4.Text = "D'Artagnan"
+        Assert.Empty(Run())
+        Assert.Equal("SELECT  * FROM leerlingen WHERE naam = 'D'Artagnan' ORDER BY 1 DESC", Window.TextBox2.Text)
     End Sub
 
     <Fact>
