@@ -194,7 +194,7 @@ Public Class Form1
                     ComboBox3.Items.Add("vak3")
                     'Standaardinvulling van ComboBox3 indien leeg
                     If ComboBox3.Text = "" Then
-                        ComboBox3.Text = "profiel"
+                        ComboBox3.Text = "leerlingen.profiel"
                     End If
                     'Idem voor ORDER BY gedeelte
                     If ComboBox5.Text = "" Then
