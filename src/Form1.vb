@@ -81,15 +81,18 @@ Public Class Form1
                 ds.Clear()
                 ' The result table is named "pelnobex" in the DataSet. The binding paths in the
                 ' WHERE branch use this same name, so both must change together.
-                da.Fill(ds, "pelnobex")         ' DataSet laden
+                Try
+                    da.Fill(ds, "pelnobex")         ' DataSet laden
+                Finally
+                    'Connection terug afsluiten, ook als de query faalt
+                    cn.Close()
+                End Try
                 ' The grid gets the DataTable itself. Table 0 is the only table in this new
                 ' DataSet, so it is the one just filled.
                 DataGrid1.DataSource = ds.Tables(0)
                 ' Clicking a column header sorts only the rows already in the grid. No new query
                 ' is sent, and TextBox2 still shows the SQL as it was run.
                 DataGrid1.AllowSorting = True
-                'Connection terug afsluiten
-                cn.Close()
                 'Laden van de querystring in de tekstvakje
                 TextBox2.Text = QueryString
             Else
@@ -216,14 +219,17 @@ Public Class Form1
                 ds2.Clear()
                 ' The same table name "pelnobex" as in the branch without WHERE. Every
                 ' "pelnobex.<column>" path below depends on it.
-                da2.Fill(ds2, "pelnobex")         ' DataSet laden
+                Try
+                    da2.Fill(ds2, "pelnobex")         ' DataSet laden
+                Finally
+                    'Connection terug afsluiten, ook als de query faalt
+                    cn.Close()
+                End Try
                 ' The grid gets ds2.Tables(0) while the text boxes below are bound to ds2 with the
                 ' path "pelnobex". All the text boxes share that one path, so they show the same
                 ' row as each other.
                 DataGrid1.DataSource = ds2.Tables(0)
                 DataGrid1.AllowSorting = True
-                'Connection terug afsluiten
-                cn.Close()
 
                 'Koppelen van de invulvakken aan de resultaten
                 Dim integer1 As Integer
@@ -2210,13 +2216,16 @@ Public Class Form1
             ' "leerlingen", and the DataSource below takes the table by that name.
             ds3.Clear()
             'Conversie van data uit de DDBB in de DataSet datatype
-            da3.Fill(ds3, "leerlingen") ' DataSet laden
+            Try
+                da3.Fill(ds3, "leerlingen") ' DataSet laden
+            Finally
+                'Code afsluiten, ook als de query faalt
+                cn2.Close()
+            End Try
             'Aanpassingen van Combobox4 base on criteria voor Combobox3
             ComboBox4.DataSource = ds3.Tables("leerlingen")
             'Laadt alle id's van de tafel leerlingen
             ComboBox4.DisplayMember = "id"
-            'Code afsluiten
-            cn2.Close()
         End If
         'Wanneer combobox 3 naam wordt, dan kan in combobox 4 enkel de naam's gekozen worden. Deze code is hetzelfde als diegene van tijdens de aanpassing van de zichtbare velden van combobx 3 die er aan verwant zijn
         If ComboBox3.Text = "naam" Then
@@ -2247,13 +2256,16 @@ Public Class Form1
             ' takes from ds4.
             ds4.Clear()
             'Conversie van data uit de DDBB in de DataSet datatype
-            da4.Fill(ds4, "leerlingen") ' DataSet laden
+            Try
+                da4.Fill(ds4, "leerlingen") ' DataSet laden
+            Finally
+                'Code afsluiten, ook als de query faalt
+                cn3.Close()
+            End Try
             'Aanpassingen van Combobox4 base on criteria voor Combobox4
             ComboBox4.DataSource = ds4.Tables("leerlingen")
             'Laadt alle naam's van de tafel leerlingen
             ComboBox4.DisplayMember = "naam"
-            'Code afsluiten
-            cn3.Close()
         End If
         'Wanneer combobox 3 profiel wordt, dan kan in combobox 4 enkel de profielen CM, EM, NG en NT gekozen worden.
         If ComboBox3.Text = "profiel" Then
