@@ -272,6 +272,14 @@ Public Class Form1
                         End If
                     Next integer2
 
+                    ' As for profielen, Text is emptied on all six boxes first, so the vak values of
+                    ' an earlier join run do not stay on screen beside this pupil.
+                    TextBox3.Text = ""
+                    TextBox4.Text = ""
+                    TextBox5.Text = ""
+                    TextBox6.Text = ""
+                    TextBox7.Text = ""
+                    TextBox8.Text = ""
                     ' All six bindings are removed before new ones are added. A second binding on
                     ' the same "Text" property of a control makes DataBindings.Add throw. Removing
                     ' all six also detaches the boxes from the DataSet of an earlier run.

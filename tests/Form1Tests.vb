@@ -242,5 +242,10 @@ Public Class Form1Tests
         Assert.Equal({"4|Emma|NT|wiskunde|scheikunde|natuurkunde", "6|Sem|NT|wiskunde|scheikunde|natuurkunde"}, Run())
         Assert.Equal("SELECT  id,naam,leerlingen.profiel,vak1,vak2,vak3 FROM " + Join + " WHERE leerlingen.profiel = 'NT'", Window.TextBox2.Text)
         Assert.Equal("4|Emma||wiskunde|scheikunde|natuurkunde", TextBoxes())
+        ' A pupil found next, on leerlingen, shows no vak values of the join's row.
+        Choose(Window.ComboBox2, "leerlingen")
+        Choose(Window.ComboBox4, "EM")
+        Run()
+        Assert.Equal("2|Bram|EM|||", TextBoxes())
     End Sub
 End Class
