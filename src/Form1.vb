@@ -79,10 +79,10 @@ Public Class Form1
                 ' DataSetNaam Définieren
                 Dim ds As New DataSet  'DataSet is in een virtuele ruimte, die NIET bewaard wordt indien de applicatie gesloten wordt
                 ds.Clear()
-                ' The result table is named "pelnobex" in the DataSet. The binding paths in the
+                ' The result table is named "resultaat" in the DataSet. The binding paths in the
                 ' WHERE branch use this same name, so both must change together.
                 Try
-                    da.Fill(ds, "pelnobex")         ' DataSet laden
+                    da.Fill(ds, "resultaat")         ' DataSet laden
                 Finally
                     'Connection terug afsluiten, ook als de query faalt
                     cn.Close()
@@ -217,16 +217,16 @@ Public Class Form1
                 ' DataSetNaam Définieren
                 Dim ds2 As New DataSet  'DataSet is in een virtuele ruimte, die NIET bewaard wordt indien de applicatie gesloten wordt
                 ds2.Clear()
-                ' The same table name "pelnobex" as in the branch without WHERE. Every
-                ' "pelnobex.<column>" path below depends on it.
+                ' The same table name "resultaat" as in the branch without WHERE. Every
+                ' "resultaat.<column>" path below depends on it.
                 Try
-                    da2.Fill(ds2, "pelnobex")         ' DataSet laden
+                    da2.Fill(ds2, "resultaat")         ' DataSet laden
                 Finally
                     'Connection terug afsluiten, ook als de query faalt
                     cn.Close()
                 End Try
                 ' The grid gets ds2.Tables(0) while the text boxes below are bound to ds2 with the
-                ' path "pelnobex". All the text boxes share that one path, so they show the same
+                ' path "resultaat". All the text boxes share that one path, so they show the same
                 ' row as each other.
                 DataGrid1.DataSource = ds2.Tables(0)
                 DataGrid1.AllowSorting = True
@@ -291,16 +291,16 @@ Public Class Form1
                     TextBox8.DataBindings.Clear()
 
                     If xid = True Then
-                        ' The path "pelnobex.id" is made of the table name given to Fill and a
+                        ' The path "resultaat.id" is made of the table name given to Fill and a
                         ' column name. It names a column of the result in ds2, not a field of the
                         ' database table.
-                        TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
+                        TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
                     End If
                     If xnaam = True Then
-                        TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
+                        TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
                     End If
                     If xprofiel = True Then
-                        TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                        TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                     End If
 
                 End If
@@ -314,7 +314,7 @@ Public Class Form1
                     TextBox3.DataBindings.Clear()
                     ' Example: "SELECT  id FROM leerlingen WHERE profiel = 'CM'" returns a single
                     ' column id, so only TextBox3 can be bound.
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
                 End If
 
 
@@ -324,7 +324,7 @@ Public Class Form1
                     TextBox4.Text = ""
                     TextBox5.Text = ""
                     TextBox4.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
                 End If
 
                 ' Same pattern for profiel alone. It goes to TextBox5, the third row.
@@ -333,7 +333,7 @@ Public Class Form1
                     TextBox4.Text = ""
                     TextBox5.Text = ""
                     TextBox5.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                 End If
 
 
@@ -346,8 +346,8 @@ Public Class Form1
                     TextBox3.DataBindings.Clear()
                     TextBox4.DataBindings.Clear()
                     TextBox5.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                 End If
 
                 ' The binding placed on TextBox4 first is removed again by the Clear calls below.
@@ -357,12 +357,12 @@ Public Class Form1
                     TextBox4.Text = ""
                     TextBox5.Text = ""
                     TextBox4.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
                     TextBox3.DataBindings.Clear()
                     TextBox4.DataBindings.Clear()
                     TextBox5.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
                 End If
 
 
@@ -373,12 +373,12 @@ Public Class Form1
                     TextBox4.Text = ""
                     TextBox5.Text = ""
                     TextBox5.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                     TextBox3.DataBindings.Clear()
                     TextBox4.DataBindings.Clear()
                     TextBox5.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                 End If
 
                 ' The flags are set from the profielen field list, so only xprofiel and xvak1 to
@@ -421,22 +421,22 @@ Public Class Form1
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
                     If xid = True Then
-                        TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
+                        TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
                     End If
                     If xnaam = True Then
-                        TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
+                        TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
                     End If
                     If xprofiel = True Then
-                        TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                        TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                     End If
                     If xvak1 = True Then
-                        TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                        TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                     End If
                     If xvak2 = True Then
-                        TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                        TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                     End If
                     If xvak3 = True Then
-                        TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                        TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                     End If
                 End If
 
@@ -459,7 +459,7 @@ Public Class Form1
                     TextBox8.DataBindings.Clear()
                     ' profiel alone for profielen goes to TextBox5, the same box that leerlingen
                     ' uses for profiel.
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                 End If
 
                 ' Each subject column has a fixed box: vak1 goes to TextBox6, vak2 to TextBox7 and
@@ -477,7 +477,7 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                 End If
 
                 If ComboBox2.Text = "profielen" And ComboBox1.Text = "vak2" Then
@@ -493,7 +493,7 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "profielen" And ComboBox1.Text = "vak3" Then
@@ -509,7 +509,7 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' Example: "SELECT  profiel,vak1 FROM profielen WHERE profiel = 'NT'" returns the
@@ -528,8 +528,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                 End If
 
                 If ComboBox2.Text = "profielen" And ComboBox1.Text = "profiel,vak2" Then
@@ -545,8 +545,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "profielen" And ComboBox1.Text = "profiel,vak3" Then
@@ -562,8 +562,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' Two subject columns without profiel, so TextBox5 stays unbound and only TextBox6
@@ -581,8 +581,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "profielen" And ComboBox1.Text = "vak1,vak3" Then
@@ -598,8 +598,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "profielen" And ComboBox1.Text = "vak2,vak3" Then
@@ -615,8 +615,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' The three-column lists follow the same rule: one box per selected column and
@@ -634,9 +634,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "profielen" And ComboBox1.Text = "profiel,vak1,vak3" Then
@@ -652,9 +652,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
 
@@ -671,9 +671,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' All three subjects but no profiel column, so TextBox6 to TextBox8 are bound and
@@ -691,13 +691,13 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' The full six-column list of the join. The result column for leerlingen.profiel
-                ' is bound through the path "pelnobex.profiel".
+                ' is bound through the path "resultaat.profiel".
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,leerlingen.profiel,vak1,vak2,vak3" Then
                     TextBox3.Text = ""
                     TextBox4.Text = ""
@@ -712,12 +712,12 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
 
                 End If
 
@@ -737,11 +737,11 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
 
@@ -761,7 +761,7 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
                 End If
 
                 ' The column naam of the join result goes to TextBox4, the same box as for the
@@ -779,11 +779,11 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
                 End If
 
                 ' In the SELECT list the profiel column is written as leerlingen.profiel. The
-                ' binding still uses the column name profiel in the path "pelnobex.profiel".
+                ' binding still uses the column name profiel in the path "resultaat.profiel".
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "leerlingen.profiel" Then
                     TextBox3.Text = ""
                     TextBox4.Text = ""
@@ -797,7 +797,7 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                 End If
 
                 ' Single subject columns of the join go to the same boxes as for profielen:
@@ -815,7 +815,7 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "vak2" Then
@@ -831,7 +831,7 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "vak3" Then
@@ -847,7 +847,7 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' The two-column join lists start here. Each block binds exactly the two boxes of
@@ -865,8 +865,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,leerlingen.profiel" Then
@@ -882,8 +882,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                 End If
 
                 ' Example: "SELECT  id,vak1 FROM (leerlingen INNER JOIN profielen ON
@@ -902,8 +902,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,vak2" Then
@@ -919,8 +919,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,vak3" Then
@@ -936,8 +936,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' Both columns come from leerlingen even though the FROM part is the join. Each
@@ -955,8 +955,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,vak1" Then
@@ -972,8 +972,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,vak2" Then
@@ -989,8 +989,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,vak3" Then
@@ -1006,8 +1006,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' A profiel column plus one subject column. The subject box depends on the vak
@@ -1025,8 +1025,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "leerlingen.profiel,vak2" Then
@@ -1042,8 +1042,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "leerlingen.profiel,vak3" Then
@@ -1059,8 +1059,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "vak1,vak2" Then
@@ -1076,8 +1076,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "vak1,vak3" Then
@@ -1093,8 +1093,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "vak2,vak3" Then
@@ -1110,8 +1110,8 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' The three-column join lists start here. The rule stays the same: clear all six
@@ -1129,9 +1129,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,vak1" Then
@@ -1147,9 +1147,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,vak2" Then
@@ -1165,9 +1165,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,vak3" Then
@@ -1183,9 +1183,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' Example: "SELECT  id,leerlingen.profiel,vak1 FROM (...) WHERE leerlingen.profiel
@@ -1204,9 +1204,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,leerlingen.profiel,vak2" Then
@@ -1222,9 +1222,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,leerlingen.profiel,vak3" Then
@@ -1240,9 +1240,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,vak1,vak2" Then
@@ -1258,9 +1258,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
 
@@ -1277,9 +1277,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,vak2,vak3" Then
@@ -1295,9 +1295,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,leerlingen.profiel,vak1" Then
@@ -1313,9 +1313,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,leerlingen.profiel,vak2" Then
@@ -1331,9 +1331,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,leerlingen.profiel,vak3" Then
@@ -1349,9 +1349,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,vak1,vak2" Then
@@ -1367,9 +1367,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,vak1,vak3" Then
@@ -1385,9 +1385,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,vak2,vak3" Then
@@ -1403,9 +1403,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "leerlingen.profiel,vak1,vak2" Then
@@ -1421,9 +1421,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "leerlingen.profiel,vak1,vak3" Then
@@ -1439,9 +1439,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "leerlingen.profiel,vak2,vak3" Then
@@ -1457,9 +1457,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "vak1,vak2,vak3" Then
@@ -1475,9 +1475,9 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' The four-column join lists start here. Two of the six boxes stay empty in each
@@ -1495,10 +1495,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,leerlingen.profiel,vak2" Then
@@ -1514,10 +1514,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,leerlingen.profiel,vak3" Then
@@ -1533,10 +1533,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,vak1,vak2" Then
@@ -1552,10 +1552,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,vak1,vak3" Then
@@ -1571,10 +1571,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,vak2,vak3" Then
@@ -1590,10 +1590,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,leerlingen.profiel,vak1,vak2" Then
@@ -1609,10 +1609,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,leerlingen.profiel,vak1,vak3" Then
@@ -1628,10 +1628,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,leerlingen.profiel,vak2,vak3" Then
@@ -1647,10 +1647,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,vak1,vak2,vak3" Then
@@ -1666,10 +1666,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,leerlingen.profiel,vak1,vak2" Then
@@ -1685,10 +1685,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,leerlingen.profiel,vak1,vak3" Then
@@ -1704,10 +1704,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,leerlingen.profiel,vak2,vak3" Then
@@ -1723,10 +1723,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,vak1,vak2,vak3" Then
@@ -1742,10 +1742,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "leerlingen.profiel,vak1,vak2,vak3" Then
@@ -1761,10 +1761,10 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 ' The five-column join lists. Each leaves exactly one box unbound: the one whose
@@ -1782,11 +1782,11 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,leerlingen.profiel,vak1,vak3" Then
@@ -1802,11 +1802,11 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,leerlingen.profiel,vak2,vak3" Then
@@ -1822,11 +1822,11 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,naam,vak1,vak2,vak3" Then
@@ -1842,11 +1842,11 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "id,leerlingen.profiel,vak1,vak2,vak3" Then
@@ -1862,11 +1862,11 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox3.DataBindings.Add("Text", ds2, "pelnobex.id")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox3.DataBindings.Add("Text", ds2, "resultaat.id")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
 
                 If ComboBox2.Text = "(leerlingen INNER JOIN profielen ON leerlingen.profiel = profielen.profiel)" And ComboBox1.Text = "naam,leerlingen.profiel,vak1,vak2,vak3" Then
@@ -1882,11 +1882,11 @@ Public Class Form1
                     TextBox6.DataBindings.Clear()
                     TextBox7.DataBindings.Clear()
                     TextBox8.DataBindings.Clear()
-                    TextBox4.DataBindings.Add("Text", ds2, "pelnobex.naam")
-                    TextBox5.DataBindings.Add("Text", ds2, "pelnobex.profiel")
-                    TextBox6.DataBindings.Add("Text", ds2, "pelnobex.vak1")
-                    TextBox7.DataBindings.Add("Text", ds2, "pelnobex.vak2")
-                    TextBox8.DataBindings.Add("Text", ds2, "pelnobex.vak3")
+                    TextBox4.DataBindings.Add("Text", ds2, "resultaat.naam")
+                    TextBox5.DataBindings.Add("Text", ds2, "resultaat.profiel")
+                    TextBox6.DataBindings.Add("Text", ds2, "resultaat.vak1")
+                    TextBox7.DataBindings.Add("Text", ds2, "resultaat.vak2")
+                    TextBox8.DataBindings.Add("Text", ds2, "resultaat.vak3")
                 End If
                 ' The query text is shown last, after the grid and the bindings are set. It is
                 ' the string that was sent to the database, with the value in the place of ?.
